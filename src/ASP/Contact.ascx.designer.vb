@@ -1,0 +1,18 @@
+Option Strict On
+Option Explicit On
+
+Imports System.Web.UI
+
+Namespace ASP
+<System.Runtime.CompilerServices.CompilerGlobalScope()> _
+Public Class control_contact_ascx
+    Inherits System.Web.UI.UserControl
+
+    <DebuggerNonUserCode()> _
+    Protected Overrides Sub FrameworkInitialize()
+        MyBase.FrameworkInitialize()
+        Dim parser As IParserAccessor = Me
+        parser.AddParsedSubObject(New LiteralControl("<div>" & vbCrLf & "  <h3>Contact</h3>" & vbCrLf & "</div>"))
+    End Sub
+End Class
+End Namespace
