@@ -9,14 +9,14 @@ Inherits AlvinoFrontPage
     Protected WithEvents Contact1 As ASP.control_contact_ascx
     Protected WithEvents news1 As ASP.control_news_ascx
 
-    Protected ReadOnly Property [Profile]() As System.Web.Profile.DefaultProfile
+    Protected ReadOnly Property Profile() As System.Web.Profile.DefaultProfile
         Get
             ' Throws if the context profile is not a DefaultProfile.
             Return CType(Me.Context.Profile, System.Web.Profile.DefaultProfile)
         End Get
     End Property
 
-    Protected ReadOnly Property [ApplicationInstance]() As System.Web.HttpApplication
+    Protected ReadOnly Property ApplicationInstance() As System.Web.HttpApplication
         Get
             Return Me.Context.ApplicationInstance
         End Get
