@@ -11,8 +11,7 @@ Public Class control_contact_ascx
     <DebuggerNonUserCode()> _
     Protected Overrides Sub FrameworkInitialize()
         MyBase.FrameworkInitialize()
-        Dim parser As IParserAccessor = Me
-        parser.AddParsedSubObject(New LiteralControl("<div>" & vbCrLf & "  <h3>Contact</h3>" & vbCrLf & "</div>"))
+        Me.AddParsedSubObject(New LiteralControl("<div>" & vbCrLf & "  <h3>Contact</h3>" & vbCrLf & "</div>"))
     End Sub
 End Class
 End Namespace

@@ -70,15 +70,11 @@ Public Class office_aspx
 
     <DebuggerNonUserCode()> _
     Private Sub __BuildControlContent2(ByVal __ctrl As Control)
-        Dim contactControl As control_contact_ascx
-        Dim newsControl As control_news_ascx
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 1853, True))
-        contactControl = __BuildControlContact1()
-        parser.AddParsedSubObject(contactControl)
+        parser.AddParsedSubObject(__BuildControlContact1())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            " & vbCrLf & "              </td>" & vbCrLf & "          </tr>" & vbCrLf & "          <tr>" & vbCrLf & "            <td>&nbsp;</td>" & vbCrLf & "          </tr>" & vbCrLf & "          <tr>" & vbCrLf & "            <td>" & vbCrLf & "              " & vbCrLf & "                "))
-        newsControl = __BuildControlnews1()
-        parser.AddParsedSubObject(newsControl)
+        parser.AddParsedSubObject(__BuildControlnews1())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "              " & vbCrLf & "              </td>" & vbCrLf & "          </tr>" & vbCrLf & "        </table></td>" & vbCrLf & "        <td width=""26"">&nbsp;</td>" & vbCrLf & "      </tr>" & vbCrLf & "    </table></td>" & vbCrLf & "  </tr>" & vbCrLf & "  <tr>" & vbCrLf & "    <td>&nbsp;</td>" & vbCrLf & "  </tr>" & vbCrLf & "</table>" & vbCrLf))
     End Sub
 
